@@ -42,7 +42,6 @@ Public Class Win32PrintClass
 
     Public Sub EndDoc()
         System.IO.File.AppendAllText(printerName & ".txt", document.ToString())
-        document.Clear()
     End Sub
 
 End Class
