@@ -15,6 +15,27 @@ Public Class Form1Tests
         Return text.Replace(Environment.NewLine, vbLf)
     End Function
 
+    ' Runs the click and closes each message box that it shows; returns how many it showed.
+    Private Shared Function MessagesShownBy(ByVal click As Action) As Integer
+        Dim shown As New List(Of Form)
+        Dim onIdle As EventHandler = Sub()
+                                         For Each open As Form In Application.OpenForms
+                                             If Not TypeOf open Is Form1 AndAlso Not shown.Contains(open) Then
+                                                 shown.Add(open)
+                                                 open.Close()
+                                                 Exit For
+                                             End If
+                                         Next
+                                     End Sub
+        AddHandler Application.Idle, onIdle
+        Try
+            click()
+        Finally
+            RemoveHandler Application.Idle, onIdle
+        End Try
+        Return shown.Count
+    End Function
+
     <Fact>
     Public Sub StartShowsForm1AsMainWindow()
         Dim shown As Form = Nothing
@@ -55,6 +76,19 @@ Public Class Form1Tests
         Assert.Equal(lines.Length - 1, last)
         Assert.Equal(41, lines.Length)
         Assert.All(lines.Where(Function(line) line.Contains("$")), Sub(line) Assert.Equal(42, line.Length))
+
+        ' Without the image the error is shown and what was sent before it is still ended.
+        IO.File.Move("sample2.bmp", "sample2.bmp.moved")
+        Try
+            Using form As New Form1
+                form.Show()
+                Assert.Equal(1, MessagesShownBy(AddressOf form.btn_Print.PerformClick))
+            End Using
+        Finally
+            IO.File.Move("sample2.bmp.moved", "sample2.bmp")
+        End Try
+        Dim ended = Printed("SELTETEC SRP-330").Split(vbLf(0))
+        Assert.Equal({"Ends Today !", ""}, ended.Skip(38))
     End Sub
 
     <Fact>
@@ -74,8 +108,8 @@ Public Class Form1Tests
             form.Show()
             For Each typed In {"27", "abc", ""}
                 form.txControl.Text = typed
-                form.lkCut.GetType().GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                    Invoke(form.lkCut, {New LinkLabelLinkClickedEventArgs(form.lkCut.Links(0))})
+                MessagesShownBy(Sub() form.lkCut.GetType().GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                    Invoke(form.lkCut, {New LinkLabelLinkClickedEventArgs(form.lkCut.Links(0))}))
                 Assert.Equal(If(typed = "27", "[font FontControl 9.5 False False]" & vbLf & "[control  27]" & vbLf, Nothing), Printed("SELTETEC SRP-330"))
             Next
         End Using
