@@ -23,8 +23,8 @@ Partial Class Form1
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.btn_Print = New System.Windows.Forms.Button()
-        Me.btAbriCajon = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btAbrirCajon5Pin = New System.Windows.Forms.Button()
+        Me.btAbrirCajon1Pin = New System.Windows.Forms.Button()
         Me.txImpresora = New System.Windows.Forms.TextBox()
         Me.lkCut = New System.Windows.Forms.LinkLabel()
         Me.txControl = New System.Windows.Forms.TextBox()
@@ -47,23 +47,23 @@ Partial Class Form1
         Me.btn_Print.Text = "Prints Receipt"
         Me.btn_Print.UseVisualStyleBackColor = True
         '
-        'btAbriCajon
+        'btAbrirCajon5Pin
         '
-        Me.btAbriCajon.Location = New System.Drawing.Point(12, 89)
-        Me.btAbriCajon.Name = "btAbriCajon"
-        Me.btAbriCajon.Size = New System.Drawing.Size(230, 70)
-        Me.btAbriCajon.TabIndex = 0
-        Me.btAbriCajon.Text = "Abrir Cajón 5 pin"
-        Me.btAbriCajon.UseVisualStyleBackColor = True
+        Me.btAbrirCajon5Pin.Location = New System.Drawing.Point(12, 89)
+        Me.btAbrirCajon5Pin.Name = "btAbrirCajon5Pin"
+        Me.btAbrirCajon5Pin.Size = New System.Drawing.Size(230, 70)
+        Me.btAbrirCajon5Pin.TabIndex = 0
+        Me.btAbrirCajon5Pin.Text = "Abrir Cajón 5 pin"
+        Me.btAbrirCajon5Pin.UseVisualStyleBackColor = True
         '
-        'Button1
+        'btAbrirCajon1Pin
         '
-        Me.Button1.Location = New System.Drawing.Point(12, 165)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(230, 70)
-        Me.Button1.TabIndex = 0
-        Me.Button1.Text = "Abrir Cajón 1 pin"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btAbrirCajon1Pin.Location = New System.Drawing.Point(12, 165)
+        Me.btAbrirCajon1Pin.Name = "btAbrirCajon1Pin"
+        Me.btAbrirCajon1Pin.Size = New System.Drawing.Size(230, 70)
+        Me.btAbrirCajon1Pin.TabIndex = 0
+        Me.btAbrirCajon1Pin.Text = "Abrir Cajón 1 pin"
+        Me.btAbrirCajon1Pin.UseVisualStyleBackColor = True
         '
         'txImpresora
         '
@@ -178,8 +178,8 @@ Partial Class Form1
         Me.Controls.Add(Me.txControl)
         Me.Controls.Add(Me.lkCut)
         Me.Controls.Add(Me.txImpresora)
-        Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.btAbriCajon)
+        Me.Controls.Add(Me.btAbrirCajon1Pin)
+        Me.Controls.Add(Me.btAbrirCajon5Pin)
         Me.Controls.Add(Me.btn_Print)
         Me.Name = "Form1"
         Me.Text = "CYROVIA VB.net Program"
@@ -188,8 +188,8 @@ Partial Class Form1
 
     End Sub
     Friend WithEvents btn_Print As System.Windows.Forms.Button
-    Friend WithEvents btAbriCajon As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btAbrirCajon5Pin As System.Windows.Forms.Button
+    Friend WithEvents btAbrirCajon1Pin As System.Windows.Forms.Button
     Friend WithEvents txImpresora As System.Windows.Forms.TextBox
     Friend WithEvents lkCut As System.Windows.Forms.LinkLabel
     Friend WithEvents txControl As System.Windows.Forms.TextBox

@@ -95,9 +95,9 @@ Public Class Form1Tests
     Public Sub DrawerButtonsOpenTheDrawer()
         Using form As New Form1
             form.Show()
-            form.btAbriCajon.PerformClick()
+            form.btAbrirCajon5Pin.PerformClick()
             Assert.Equal("[drawer 5]" & vbLf, Printed("SELTETEC SRP-330"))
-            form.Button1.PerformClick()
+            form.btAbrirCajon1Pin.PerformClick()
             Assert.Equal("[drawer 2]" & vbLf, Printed("SELTETEC SRP-330"))
         End Using
     End Sub
@@ -130,9 +130,9 @@ Public Class Form1Tests
     Public Sub EditedPrinterNameAppliesToTheNextClick()
         Using form As New Form1
             form.Show()
-            form.btAbriCajon.PerformClick()
+            form.btAbrirCajon5Pin.PerformClick()
             form.txImpresora.Text = "Edited printer"
-            form.btAbriCajon.PerformClick()
+            form.btAbrirCajon5Pin.PerformClick()
         End Using
         Assert.Equal("[drawer 5]" & vbLf, Printed("SELTETEC SRP-330"))
         Assert.Equal("[drawer 5]" & vbLf, Printed("Edited printer"))
