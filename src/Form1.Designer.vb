@@ -26,7 +26,7 @@ Partial Class Form1
         Me.btAbrirCajon5Pin = New System.Windows.Forms.Button()
         Me.btAbrirCajon1Pin = New System.Windows.Forms.Button()
         Me.txImpresora = New System.Windows.Forms.TextBox()
-        Me.lkCut = New System.Windows.Forms.LinkLabel()
+        Me.lkEjecutar = New System.Windows.Forms.LinkLabel()
         Me.txControl = New System.Windows.Forms.TextBox()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button3 = New System.Windows.Forms.Button()
@@ -73,15 +73,15 @@ Partial Class Form1
         Me.txImpresora.TabIndex = 1
         Me.txImpresora.Text = "SELTETEC SRP-330"
         '
-        'lkCut
+        'lkEjecutar
         '
-        Me.lkCut.AutoSize = True
-        Me.lkCut.Location = New System.Drawing.Point(194, 241)
-        Me.lkCut.Name = "lkCut"
-        Me.lkCut.Size = New System.Drawing.Size(46, 13)
-        Me.lkCut.TabIndex = 2
-        Me.lkCut.TabStop = True
-        Me.lkCut.Text = "Ejecutar"
+        Me.lkEjecutar.AutoSize = True
+        Me.lkEjecutar.Location = New System.Drawing.Point(194, 241)
+        Me.lkEjecutar.Name = "lkEjecutar"
+        Me.lkEjecutar.Size = New System.Drawing.Size(46, 13)
+        Me.lkEjecutar.TabIndex = 2
+        Me.lkEjecutar.TabStop = True
+        Me.lkEjecutar.Text = "Ejecutar"
         '
         'txControl
         '
@@ -176,7 +176,7 @@ Partial Class Form1
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.txControl)
-        Me.Controls.Add(Me.lkCut)
+        Me.Controls.Add(Me.lkEjecutar)
         Me.Controls.Add(Me.txImpresora)
         Me.Controls.Add(Me.btAbrirCajon1Pin)
         Me.Controls.Add(Me.btAbrirCajon5Pin)
@@ -191,7 +191,7 @@ Partial Class Form1
     Friend WithEvents btAbrirCajon5Pin As System.Windows.Forms.Button
     Friend WithEvents btAbrirCajon1Pin As System.Windows.Forms.Button
     Friend WithEvents txImpresora As System.Windows.Forms.TextBox
-    Friend WithEvents lkCut As System.Windows.Forms.LinkLabel
+    Friend WithEvents lkEjecutar As System.Windows.Forms.LinkLabel
     Friend WithEvents txControl As System.Windows.Forms.TextBox
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Button3 As System.Windows.Forms.Button

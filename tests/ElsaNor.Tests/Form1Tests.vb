@@ -108,8 +108,8 @@ Public Class Form1Tests
             form.Show()
             For Each typed In {"27", "abc", ""}
                 form.txControl.Text = typed
-                MessagesShownBy(Sub() form.lkCut.GetType().GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                    Invoke(form.lkCut, {New LinkLabelLinkClickedEventArgs(form.lkCut.Links(0))}))
+                MessagesShownBy(Sub() form.lkEjecutar.GetType().GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                    Invoke(form.lkEjecutar, {New LinkLabelLinkClickedEventArgs(form.lkEjecutar.Links(0))}))
                 Assert.Equal(If(typed = "27", "[font FontControl 9.5 False False]" & vbLf & "[control  27]" & vbLf, Nothing), Printed("SELTETEC SRP-330"))
             Next
         End Using
