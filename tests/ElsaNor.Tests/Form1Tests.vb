@@ -87,8 +87,7 @@ Public Class Form1Tests
         Finally
             IO.File.Move("sample2.bmp.moved", "sample2.bmp")
         End Try
-        Dim ended = Printed("SELTETEC SRP-330").Split(vbLf(0))
-        Assert.Equal({"Ends Today !", ""}, ended.Skip(38))
+        Assert.Equal({"Ends Today !", ""}, Printed("SELTETEC SRP-330").Split(vbLf(0)).Skip(38))
     End Sub
 
     <Fact>
